@@ -35,7 +35,11 @@ Public Module Program
                         Application.Exit()
                     End Sub
                 timer.Start()
-                GetType(Depth_Map_Extraction.depthMapExtract).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+                Try
+                    GetType(Depth_Map_Extraction.depthMapExtract).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+                Catch ex As Reflection.TargetInvocationException
+                    failure = ex.InnerException
+                End Try
                 timer.Dispose()
             End Sub)
         ui.IsBackground = True
