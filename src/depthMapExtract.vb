@@ -64,8 +64,8 @@ Public Class depthMapExtract
             Me.fileSize = sourceImageArray.Length.ToString
             Me.sourceImageDataSize.Text = "Size: " + Me.fileSize + " Bytes"
 
-            Dim sourceHeight As String = Image.FromStream(New IO.MemoryStream(sourceImageArray)).Height.ToString
-            Dim sourceWidth As String = Image.FromStream(New IO.MemoryStream(sourceImageArray)).Width.ToString
+            Dim sourceHeight As String = Me.PictureBox1.Image.Height.ToString
+            Dim sourceWidth As String = Me.PictureBox1.Image.Width.ToString
             Dim sourceRes As String = "Resolution: " + sourceWidth + " x " + sourceHeight + " pixels"
             Me.sourceResLabel.Text = sourceRes
             Me.Refresh()
@@ -131,16 +131,16 @@ Public Class depthMapExtract
                 Me.depthMapSize = depthMapArray.Length.ToString
                 Me.depthMapImageDataSize.Text = Me.depthMapSize + " Bytes"
 
-                Dim depthMapHeight As String = Image.FromStream(New IO.MemoryStream(depthMapArray)).Height.ToString
-                Dim depthMapWidth As String = Image.FromStream(New IO.MemoryStream(depthMapArray)).Width.ToString
+                Dim depthMapHeight As String = Me.PictureBox2.Image.Height.ToString
+                Dim depthMapWidth As String = Me.PictureBox2.Image.Width.ToString
                 Dim depthMapRes As String = "Resolution: " + depthMapWidth + " x " + depthMapHeight + " pixels"
                 Me.depthMapResLabel.Text = depthMapRes
 
                 Me.Refresh()
             End If
+            'Enable extract button
+            Me.extractButton.Enabled = True
         End If
-        'Enable extract button
-        Me.extractButton.Enabled = True
     End Sub
 #End Region
 
@@ -181,9 +181,8 @@ Public Class depthMapExtract
         Array.Copy(sourceImageArray, start_index, depthMapArray, 0, sourceImageArray.Count - start_index)
 
         If (saveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            ' The True argument appends. If the chosen file already exists, these bytes are added
-            ' to its end rather than replacing it.
-            My.Computer.FileSystem.WriteAllBytes(saveFileDialog.FileName, depthMapArray, True)
+            ' A file that already exists is replaced.
+            My.Computer.FileSystem.WriteAllBytes(saveFileDialog.FileName, depthMapArray, False)
         End If
     End Sub
 #End Region
@@ -204,8 +203,8 @@ Public Class depthMapExtract
             Me.fileSize2 = sourceImageArray.Length.ToString
             Me.sourceImageDataSize2.Text = "Size: " + Me.fileSize2 + " Bytes"
 
-            Dim sourceHeight As String = Image.FromStream(New IO.MemoryStream(sourceImageArray)).Height.ToString
-            Dim sourceWidth As String = Image.FromStream(New IO.MemoryStream(sourceImageArray)).Width.ToString
+            Dim sourceHeight As String = Me.PictureBox3.Image.Height.ToString
+            Dim sourceWidth As String = Me.PictureBox3.Image.Width.ToString
             Dim sourceRes As String = "Resolution: " + sourceWidth + " x " + sourceHeight + " pixels"
             Me.sourceResLabel2.Text = sourceRes
             Me.Refresh()
@@ -281,8 +280,8 @@ Public Class depthMapExtract
                 ' Only the first stream's size and resolution are shown on this tab.
                 Me.depthMapImageDataSize2.Text = "Size: " + Me.depthMapSize2 + " Bytes"
 
-                Dim depthMapHeight As String = Image.FromStream(New IO.MemoryStream(depthMapArray1)).Height.ToString
-                Dim depthMapWidth As String = Image.FromStream(New IO.MemoryStream(depthMapArray1)).Width.ToString
+                Dim depthMapHeight As String = Me.PictureBox5.Image.Height.ToString
+                Dim depthMapWidth As String = Me.PictureBox5.Image.Width.ToString
                 Dim depthMapRes As String = "Resolution: " + depthMapWidth + " x " + depthMapHeight + " pixels"
                 Me.depthMapResLabel2.Text = depthMapRes
 
@@ -368,9 +367,9 @@ Public Class depthMapExtract
                 Me.PictureBox7.Image = Image.FromStream(New IO.MemoryStream(depthMapArray3))
                 Me.PictureBox7.SizeMode = PictureBoxSizeMode.Zoom
             End If
+            'Enable extract button
+            Me.extractButton2.Enabled = True
         End If
-        'Enable extract button
-        Me.extractButton2.Enabled = True
     End Sub
 #End Region
 
@@ -447,11 +446,11 @@ Public Class depthMapExtract
         ' Nothing is written if the folder dialog is cancelled.
         If (FolderBrowserDialog.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Dim storagePath As String = FolderBrowserDialog.SelectedPath
-            ' The file names are fixed and follow search order. The append flag adds bytes to any
-            ' existing file of the same name in that folder.
-            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap001.jpg", depthMapArray1, True)
-            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap002.jpg", depthMapArray2, True)
-            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap003.jpg", depthMapArray3, True)
+            ' The file names are fixed and follow search order. Any existing file of the same name
+            ' in that folder is replaced.
+            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap001.jpg", depthMapArray1, False)
+            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap002.jpg", depthMapArray2, False)
+            My.Computer.FileSystem.WriteAllBytes(storagePath + "\depthMap003.jpg", depthMapArray3, False)
         End If
     End Sub
 #End Region

@@ -28,7 +28,10 @@ Public Class JobTests
 
     <Fact>
     Public Sub OpenStandardImageShowsPhotoAndDepthMap()
-        Run(Click("StandardImageToolStripMenuItem"), AnswerFile(Photo(Source, Depth1)),
+        ' Cancelling the first open leaves Extract off, as there is nothing to extract.
+        Run(Click("StandardImageToolStripMenuItem"), CancelDialog(),
+            Check(Sub(main) Assert.False(Part(Of Button)(main, "extractButton").Enabled)),
+            Click("StandardImageToolStripMenuItem"), AnswerFile(Photo(Source, Depth1)),
             Check(Sub(main)
                       Assert.Equal(New Size(40, 30), Part(Of PictureBox)(main, "PictureBox1").Image.Size)
                       Assert.Equal(New Size(20, 10), Part(Of PictureBox)(main, "PictureBox2").Image.Size)
@@ -43,14 +46,18 @@ Public Class JobTests
 
     <Fact>
     Public Sub ExtractSavesTheDepthMap()
+        ' Saving over a file, once the dialog's question is answered, replaces it.
         Dim saved = Path.Combine(NewFolder(), "depth.jpg")
-        Run(Click("openButton"), AnswerFile(Photo(Source, Depth1)), Click("extractButton"), AnswerFile(saved), CloseWindow())
+        File.WriteAllBytes(saved, Source)
+        Run(Click("openButton"), AnswerFile(Photo(Source, Depth1)), Click("extractButton"), AnswerFile(saved), AnswerDialog(), CloseWindow())
         Assert.Equal(Depth1, File.ReadAllBytes(saved))
     End Sub
 
     <Fact>
     Public Sub Open4ViewImageShowsPhotoAndThreeDepthMaps()
-        Run(Click("openButton2"), AnswerFile(Photo(Source, Depth1, Depth2, Depth3)),
+        Run(Click("openButton2"), CancelDialog(),
+            Check(Sub(main) Assert.False(Part(Of Button)(main, "extractButton2").Enabled)),
+            Click("openButton2"), AnswerFile(Photo(Source, Depth1, Depth2, Depth3)),
             Check(Sub(main)
                       Assert.Equal(New Size(40, 30), Part(Of PictureBox)(main, "PictureBox3").Image.Size)
                       Assert.Equal(New Size(40, 30), Part(Of PictureBox)(main, "PictureBox4").Image.Size)
@@ -66,7 +73,9 @@ Public Class JobTests
 
     <Fact>
     Public Sub Extract4ViewSavesThreeDepthMapsInTheFolder()
+        ' A file of the same name already in the folder is replaced.
         Dim folder = NewFolder()
+        File.WriteAllBytes(Path.Combine(folder, "depthMap001.jpg"), Source)
         Run(Click("ViewImageToolStripMenuItem"), AnswerFile(Photo(Source, Depth1, Depth2, Depth3)),
             Check(Sub(main) Part(Of FolderBrowserDialog)(main, "FolderBrowserDialog").SelectedPath = folder),
             Click("extractButton2"), AnswerDialog(), CloseWindow())

@@ -85,7 +85,8 @@ Public Module Program
                    Dim dialog = OpenDialog(main)
                    If dialog Is Nothing Then Return False
                    dialog.Controls.OfType(Of ComboBox)().Single(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                   dialog.AcceptButton.PerformClick()
+                   ' Clicked after this step, as the save dialog may ask whether to replace the file.
+                   main.BeginInvoke(New MethodInvoker(AddressOf dialog.AcceptButton.PerformClick))
                    Return True
                End Function
     End Function
@@ -97,6 +98,16 @@ Public Module Program
                    If dialog Is Nothing Then Return False
                    If captions IsNot Nothing Then captions.Add(dialog.Text)
                    If dialog.AcceptButton IsNot Nothing Then dialog.AcceptButton.PerformClick() Else dialog.Close()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Cancels the open or save dialog.</summary>
+    Public Function CancelDialog() As Func(Of Form, Boolean)
+        Return Function(main)
+                   Dim dialog = OpenDialog(main)
+                   If dialog Is Nothing Then Return False
+                   dialog.CancelButton.PerformClick()
                    Return True
                End Function
     End Function
