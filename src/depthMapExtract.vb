@@ -1,4 +1,3 @@
-Imports Depth_Map_Extraction.depthMapExtract
 Imports System.IO
 
 ''' <summary>
