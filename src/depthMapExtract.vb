@@ -29,7 +29,7 @@ Public Class depthMapExtract
     Public Error2_status As Boolean = False
 #End Region
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub depthMapExtract_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Both dialogs list only .jpg files because the search below assumes JPEG markers.
         openFileDialog.InitialDirectory = "C:\"
         openFileDialog.Filter = "jpg files (*.jpg)|*.jpg"
