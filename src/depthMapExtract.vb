@@ -81,7 +81,7 @@ Public Class depthMapExtract
             Dim sync_byte3 As Byte = 216 'D8
             ' -1 means no embedded start has been found yet.
             Dim start_index As Integer = -1
-            Dim Error1 As Boolean = False
+            Dim found As Boolean = False
 
             For i = 0 To sourceImageArray.Count - 1
                 ' FF D9 is the JPEG end-of-image marker. The first one found is taken as the end
@@ -94,13 +94,12 @@ Public Class depthMapExtract
                         If (sourceImageArray(j) = sync_byte1) AndAlso (sourceImageArray(j + 1) = sync_byte3) Then
                             'We've found the start of our depth maps
                             start_index = j
-                            ' Error1 becomes True only when a start was found.
-                            Error1 = True
+                            found = True
                             GoTo 1
                         End If
                     Next
                     ' Only the first FF D9 is tried. If no FF D8 follows it, the search ends with
-                    ' Error1 still False.
+                    ' found still False.
                     Exit For
                 End If
             Next
@@ -108,7 +107,7 @@ Public Class depthMapExtract
 
             ' Clears both previews and all labels, then returns before the extract button is
             ' enabled.
-            If Error1_status Or Error1 = False Then 'Check if depth map could not be found
+            If Error1_status Or found = False Then 'Check if depth map could not be found
                 MessageBox.Show("Program was unable to find any Depth Map Data.", "Error: Missing Depth Map", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 PictureBox1.Image = Nothing
                 PictureBox2.Image = Nothing
@@ -223,9 +222,9 @@ Public Class depthMapExtract
             Dim start_index1 As Integer = -1
             Dim start_index2 As Integer = -1
             Dim start_index3 As Integer = -1
-            Dim Error1 As Boolean = False
-            Dim Error2 As Boolean = False
-            Dim Error3 As Boolean = False
+            Dim found1 As Boolean = False
+            Dim found2 As Boolean = False
+            Dim found3 As Boolean = False
 
             'Look for first depth map
             For i = 0 To sourceImageArray.Count - 1
@@ -235,9 +234,7 @@ Public Class depthMapExtract
                         If (sourceImageArray(j) = sync_byte1) AndAlso (sourceImageArray(j + 1) = sync_byte3) Then
                             'We've found the start of our depth maps
                             start_index1 = j
-                            ' Error1, Error2 and Error3 each become True only when their search
-                            ' found a start.
-                            Error1 = True
+                            found1 = True
                             GoTo 1
                         End If
                     Next
@@ -247,7 +244,7 @@ Public Class depthMapExtract
 1:
             ' Any failure clears all five previews and the labels. A later failure also wipes the
             ' previews that were already filled.
-            If Error2_status Or Error1 = False Then 'Check if depth map could not be found
+            If Error2_status Or found1 = False Then 'Check if depth map could not be found
                 MessageBox.Show("Program was unable to find 4-View Depth Map Data.", "Error: Missing Depth Map", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 PictureBox3.Image = Nothing
                 PictureBox4.Image = Nothing
@@ -297,7 +294,7 @@ Public Class depthMapExtract
                         If (sourceImageArray(j) = sync_byte1) AndAlso (sourceImageArray(j + 1) = sync_byte3) Then
                             'We've found the start of our 2nd depth map
                             start_index2 = j
-                            Error2 = True
+                            found2 = True
                             GoTo 2
                         End If
                     Next
@@ -305,7 +302,7 @@ Public Class depthMapExtract
                 End If
             Next
 2:
-            If Error2_status Or Error2 = False Then 'Check if depth map could not be found
+            If Error2_status Or found2 = False Then 'Check if depth map could not be found
                 MessageBox.Show("Program was unable to find 4-View Depth Map Data.", "Error: Missing Depth Map", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 PictureBox3.Image = Nothing
                 PictureBox4.Image = Nothing
@@ -337,7 +334,7 @@ Public Class depthMapExtract
                         If (sourceImageArray(j) = sync_byte1) AndAlso (sourceImageArray(j + 1) = sync_byte3) Then
                             'We've found the start of our 3rd depth map
                             start_index3 = j
-                            Error3 = True
+                            found3 = True
                             GoTo 3
                         End If
                     Next
@@ -345,7 +342,7 @@ Public Class depthMapExtract
                 End If
             Next
 3:
-            If Error2_status Or Error3 = False Then 'Check if depth map could not be found
+            If Error2_status Or found3 = False Then 'Check if depth map could not be found
                 MessageBox.Show("Program was unable to find 4-View Depth Map Data.", "Error: Missing Depth Map", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 PictureBox3.Image = Nothing
                 PictureBox4.Image = Nothing
