@@ -120,7 +120,7 @@ Public Class depthMapExtract
                 Return
             Else
                 'Output Depth Map to PictureBox2
-                Dim depthMapArray As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index)
+                Dim depthMapArray(sourceImageArray.Count - start_index - 1) As Byte
                 Array.Copy(sourceImageArray, start_index, depthMapArray, 0, sourceImageArray.Count - start_index)
                 Me.PictureBox2.Image = Image.FromStream(New IO.MemoryStream(depthMapArray))
                 Me.PictureBox2.SizeMode = PictureBoxSizeMode.Zoom
@@ -175,7 +175,7 @@ Public Class depthMapExtract
         Next
 1:
         ' Same range as the preview: from the FF D8 start through the end of the file.
-        Dim depthMapArray As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index)
+        Dim depthMapArray(sourceImageArray.Count - start_index - 1) As Byte
         Array.Copy(sourceImageArray, start_index, depthMapArray, 0, sourceImageArray.Count - start_index)
 
         If (saveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK) Then
@@ -264,7 +264,7 @@ Public Class depthMapExtract
                 Me.PictureBox4.SizeMode = PictureBoxSizeMode.Zoom
 
                 'Output Depth Map to PictureBox5
-                Dim depthMapArray1 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index1)
+                Dim depthMapArray1(sourceImageArray.Count - start_index1 - 1) As Byte
                 ' This array runs to the end of the file, so it also holds the bytes of the second
                 ' and third streams.
                 Array.Copy(sourceImageArray, start_index1, depthMapArray1, 0, sourceImageArray.Count - start_index1)
@@ -318,7 +318,7 @@ Public Class depthMapExtract
                 Return
             Else
                 'Output Depth Map to PictureBox6
-                Dim depthMapArray2 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index2)
+                Dim depthMapArray2(sourceImageArray.Count - start_index2 - 1) As Byte
                 ' Also runs to the end of the file, so it includes the third stream's bytes.
                 Array.Copy(sourceImageArray, start_index2, depthMapArray2, 0, sourceImageArray.Count - start_index2)
                 Me.PictureBox6.Image = Image.FromStream(New IO.MemoryStream(depthMapArray2))
@@ -358,7 +358,7 @@ Public Class depthMapExtract
                 Return
             Else
                 'Output Depth Map to PictureBox7
-                Dim depthMapArray3 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index3)
+                Dim depthMapArray3(sourceImageArray.Count - start_index3 - 1) As Byte
                 Array.Copy(sourceImageArray, start_index3, depthMapArray3, 0, sourceImageArray.Count - start_index3)
                 Me.PictureBox7.Image = Image.FromStream(New IO.MemoryStream(depthMapArray3))
                 Me.PictureBox7.SizeMode = PictureBoxSizeMode.Zoom
@@ -400,7 +400,7 @@ Public Class depthMapExtract
         Next
 1:
         ' Same ranges as the preview: each array runs from its FF D8 start to the end of the file.
-        Dim depthMapArray1 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index1)
+        Dim depthMapArray1(sourceImageArray.Count - start_index1 - 1) As Byte
         Array.Copy(sourceImageArray, start_index1, depthMapArray1, 0, sourceImageArray.Count - start_index1)
 
         'Find second depth map
@@ -418,7 +418,7 @@ Public Class depthMapExtract
             End If
         Next
 2:
-        Dim depthMapArray2 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index2)
+        Dim depthMapArray2(sourceImageArray.Count - start_index2 - 1) As Byte
         Array.Copy(sourceImageArray, start_index2, depthMapArray2, 0, sourceImageArray.Count - start_index2)
 
         'Find third depth map
@@ -436,7 +436,7 @@ Public Class depthMapExtract
             End If
         Next
 3:
-        Dim depthMapArray3 As Array = Array.CreateInstance(GetType(Byte), sourceImageArray.Count - start_index3)
+        Dim depthMapArray3(sourceImageArray.Count - start_index3 - 1) As Byte
         Array.Copy(sourceImageArray, start_index3, depthMapArray3, 0, sourceImageArray.Count - start_index3)
 
         ' Nothing is written if the folder dialog is cancelled.
